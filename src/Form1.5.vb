@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Environment
-Imports ENB_FXAA_SweetFX_Manager.IniFile
+Imports ENB_FXAA_SweetFX_Manager.inichecker
 Imports Microsoft.Win32
 
 Partial Public Class Form1
@@ -138,11 +138,11 @@ Partial Public Class Form1
             Dim MyIni2 As New IniFile(Environ("USERPROFILE") & "\Documents\My Games\Skyrim\SkyrimPrefs.ini")
             ' The prompt appears only when the value is exactly "0". Any other value, including
             ' "1", leaves the file alone.
-            If MyIni2.GetIniValue("Display", "bFloatPointRenderTarget") = "0" Then
+            If MyIni2.GetString("Display", "bFloatPointRenderTarget", "") = "0" Then
                 Response = MsgBox("'bFloatPointRenderTarget = 0' in your 'SkyrimPrefs.ini'. For ENB to work correctly, it is recommended that this value is set to '1'." & vbNewLine & vbNewLine & "Set 'bFloatPointRenderTarget = 1'?", vbYesNo)
                 ' 6 is the MsgBox result for Yes.
                 If Response = 6 Then
-                    MyIni2.SetIniValue("Display", "bFloatPointRenderTarget", "1")
+                    MyIni2.WriteString("Display", "bFloatPointRenderTarget", "1")
                 End If
             End If
         End If
