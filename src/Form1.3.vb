@@ -82,7 +82,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub looptest()
-        Dim filename As String = ConfigsPath + "FILES.txt"
+        Dim filename As String = ConfigsPath + "files.txt"
         If IO.File.Exists(filename) Then
             Dim objReader As New System.IO.StreamReader(filename)
 
@@ -171,7 +171,6 @@ Partial Public Class Form1
             SetAttr(ConfigsPath + "Slot Names", vbHidden)
 
 
-            ' Windows file names ignore case, so "files.txt" and "FILES.txt" are the same file.
             ' The default list is written only when no list exists, which keeps entries the user
             ' added.
             If Dir(ConfigsPath + "files.txt") <> "" Then
@@ -216,7 +215,7 @@ Partial Public Class Form1
         ' RefreshDetection stays off after this; only CheckerTimer is switched on at the end.
         RefreshDetection.Enabled = False
 
-        Dim filesfilename As String = ConfigsPath + "FILES.txt"
+        Dim filesfilename As String = ConfigsPath + "files.txt"
         Dim deletedfilename As String = ConfigsPath + "filesusedR.txt"
         Dim isbackupraised As Boolean
         If IO.File.Exists(filesfilename) Then
@@ -251,7 +250,7 @@ Partial Public Class Form1
                                 Else
                                     System.IO.File.Copy(myroot + "\d3d9.dll", ConfigsPath + "Saved d3d9.dll's\" + "d3d9 " + "v" + myFileVersion.ProductVersion + ".dll")
                                 End If
-                                My.Computer.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                                FileIO.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                                 isbackupraised = True
                                 nbrdeleted = nbrdeleted + 1
 
@@ -278,7 +277,7 @@ Partial Public Class Form1
                                 Else
                                     System.IO.File.Copy(myroot + "\d3d11.dll", ConfigsPath + "Saved d3d11.dll's\" + "d3d11 " + "v" + myFileVersion.FileVersion + ".dll")
                                 End If
-                                My.Computer.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                                FileIO.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
                                 isbackupraised = True
 
@@ -303,7 +302,7 @@ Partial Public Class Form1
 
                         Else
 
-                            My.Computer.FileSystem.DeleteFile(myroot + "\enbhost.exe", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                            FileIO.FileSystem.DeleteFile(myroot + "\enbhost.exe", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                             isbackupraised = True
 
                             nbrdeleted = nbrdeleted + 1
@@ -315,7 +314,7 @@ Partial Public Class Form1
                         End If
 
                     Else 'if file is not d3d9.dll, d3d11.dll or enbhost.exe then just delete it.
-                        My.Computer.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         isbackupraised = True
 
                         nbrdeleted = nbrdeleted + 1
@@ -397,7 +396,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub remover_fileslist()
         Dim myroot As String = GameDir.Text
-        Dim filesfilename As String = ConfigsPath + "FILES.txt"
+        Dim filesfilename As String = ConfigsPath + "files.txt"
         If IO.File.Exists(filesfilename) Then
             Dim objReader0 As New System.IO.StreamReader(filesfilename)
 
@@ -409,7 +408,7 @@ Partial Public Class Form1
                     Else
 
                         If Dir(myroot + readfiles) <> "" Then 'if the file exists
-                            My.Computer.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                            FileIO.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
                         ElseIf Dir(myroot + readfiles, FileAttribute.Directory) <> "" Then 'if the folder exists
                             My.Computer.FileSystem.DeleteDirectory(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
@@ -420,7 +419,7 @@ Partial Public Class Form1
                     Else
 
                         If Dir(myroot + readfiles) <> "" Then 'if the file exists
-                            My.Computer.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                            FileIO.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
                         ElseIf Dir(myroot + readfiles, FileAttribute.Directory) <> "" Then 'if the folder exists
                             My.Computer.FileSystem.DeleteDirectory(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
@@ -428,7 +427,7 @@ Partial Public Class Form1
                     End If
                 Else
                     If Dir(myroot + readfiles) <> "" Then 'if the file exists
-                        My.Computer.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
                     ElseIf Dir(myroot + readfiles, FileAttribute.Directory) <> "" Then 'if the folder exists
                         My.Computer.FileSystem.DeleteDirectory(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
@@ -451,9 +450,9 @@ Partial Public Class Form1
 
         If (FolderBrowserDialog1.ShowDialog() = DialogResult.OK) Then
 
-            ' The path is stored with a trailing backslash because list entries are appended to it
-            ' directly.
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path", FolderBrowserDialog1.SelectedPath + "\")
+            ' The path is stored, under the current game's value name, with a trailing backslash
+            ' because list entries are appended to it directly.
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path" & If(gamemode = "fallout4", " FO4", If(gamemode = "witcher3", " W3", "")), FolderBrowserDialog1.SelectedPath + "\")
             GameDir.Text = FolderBrowserDialog1.SelectedPath + "\"
 
             checkcheckbox()

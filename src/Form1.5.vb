@@ -194,9 +194,9 @@ Partial Public Class Form1
                     GameDir.Text = GamePath & "\"
                     If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path FO4", Nothing) Is Nothing Then
                         MsgBox("         Fallout4.exe found!")
-                        ' This is saved without the trailing backslash that GameDir.Text gets
-                        ' above, unlike the Skyrim branch, which appends one before saving.
-                        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path FO4", GamePath) 'saves the path
+                        ' Saved with the trailing backslash that GameDir.Text gets above, as in the
+                        ' Skyrim branch.
+                        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path FO4", GamePath & "\") 'saves the path
                     End If
                 Else
                     MessageBox.Show("        Fallout4.exe not found", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -289,12 +289,12 @@ Partial Public Class Form1
                 'used to populate the 'The Witcher 3 Directory' textbox with the path from the registry on start up of the manager
                 GamePath = Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\GOG.com\Games\1207664643", "WORKINGDIR", "")
                 If Dir(GamePath & "\witcher3.exe", FileAttribute.Normal) <> "" Then
-                    ' WORKINGDIR is shown and saved as read, with no backslash added, while the
-                    ' exe test above adds its own separator.
-                    GameDir.Text = GamePath
+                    ' WORKINGDIR has no trailing backslash, so one is added before showing or
+                    ' saving the path, as in the Skyrim branch.
+                    GameDir.Text = GamePath & "\"
                     If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path W3", Nothing) Is Nothing Then
                         MsgBox("          Witcher3.exe found!")
-                        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path W3", GamePath) 'saves the path
+                        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "installed path W3", GamePath & "\") 'saves the path
                     End If
                 Else
                     MessageBox.Show("        Witcher3.exe not found", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -4,7 +4,7 @@ Partial Public Class Form1
 
     'inserted variables for smaller code
     ''' <summary>
-    ''' Reads FILES.txt under ConfigsPath, one name per line, relative to the game folder. It lists
+    ''' Reads files.txt under ConfigsPath, one name per line, relative to the game folder. It lists
     ''' the entries present in TextBox1 and backs up d3d9.dll, d3d11.dll and enbhost.exe along the
     ''' way.
     ''' </summary>
@@ -18,8 +18,8 @@ Partial Public Class Form1
 
         'declare variables
         Dim GameFolder As String 'Dir to Game folder
-        Dim filenumber As Integer 'Counts number of files in FILES.txt
-        Dim filelist As String 'ConfigsPath + FILES.txt
+        Dim filenumber As Integer 'Counts number of files in files.txt
+        Dim filelist As String 'ConfigsPath + files.txt
         Dim filelistdetection As String 'ConfigsPath + checkedfiles.txt
         Dim d3d9version As FileVersionInfo 'version info of d3d9.dll
         Dim d3d11version As FileVersionInfo 'version info of d3d11.dll
@@ -31,7 +31,7 @@ Partial Public Class Form1
         filenumber = 0
 
         'declare filelist
-        filelist = ConfigsPath & "FILES.txt"
+        filelist = ConfigsPath & "files.txt"
 
         'declare filelistdetection
         filelistdetection = ConfigsPath & "checkedfiles.txt"
@@ -126,7 +126,7 @@ Partial Public Class Form1
         End If
 
         ' detected is set exactly when filenumber grows, so a false flag means a count of zero. A
-        ' missing or empty FILES.txt also ends up here.
+        ' missing or empty files.txt also ends up here.
         If Not detected Then
             TextBox1.Text = ""
             feedback.Text = "NO FILES DETECTED"
@@ -345,7 +345,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Copies every FILES.txt entry found under GameDir into the slot folder. When FILES.txt is
+    ''' Copies every files.txt entry found under GameDir into the slot folder. When files.txt is
     ''' missing, nothing is saved and no feedback is shown.
     ''' </summary>
     Sub saveconfig()
@@ -355,7 +355,7 @@ Partial Public Class Form1
         Dim filesdetected As Boolean
 
         gamedirectory = GameDir.Text
-        filelist = ConfigsPath & "FILES.txt"
+        filelist = ConfigsPath & "files.txt"
         If File.Exists(filelist) Then
             Dim reader As New StreamReader(filelist)
 

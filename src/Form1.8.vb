@@ -29,14 +29,14 @@ Partial Public Class Form1
                         My.Computer.FileSystem.CopyDirectory(ConfigsPath & slotnumber & "\ReShade", GameDir.Text & "\ReShade", True)
                         feedback.Text = "CONFIG '" & slottext & "' LOADED"
                     Else
-                        ' This runs before FILES.txt is read, whichever load path is taken.
+                        ' This runs before files.txt is read, whichever load path is taken.
                         remover_fileslist()
                         Dim filepath2 As String
-                        ' FILES.txt sits directly under ConfigsPath, not inside the slot. Each
+                        ' files.txt sits directly under ConfigsPath, not inside the slot. Each
                         ' line is one name, used relative to both the slot folder and the game
                         ' folder. If the list is missing, nothing is copied, but the slot is still
                         ' reported as loaded and recorded as active.
-                        filepath2 = ConfigsPath & "FILES.txt"
+                        filepath2 = ConfigsPath & "files.txt"
                         If (File.Exists(filepath2)) Then
                             Dim readFiles As IO.StreamReader
                             readFiles = New IO.StreamReader(filepath2)
@@ -116,7 +116,7 @@ Partial Public Class Form1
                     ' no ReShade folder.
                     remover_fileslist()
                     Dim filepath2 As String
-                    filepath2 = ConfigsPath & "FILES.txt"
+                    filepath2 = ConfigsPath & "files.txt"
                     If (File.Exists(filepath2)) Then
                         Dim readFiles As IO.StreamReader
                         readFiles = New IO.StreamReader(filepath2)

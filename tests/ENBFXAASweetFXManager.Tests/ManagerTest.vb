@@ -35,20 +35,20 @@ Public MustInherit Class ManagerTest
     ''' Stores the game and configs folders as the folder dialogs do, so the manager opens for
     ''' that game without asking.
     ''' </summary>
-    Protected Sub StoreFolders(ByVal game As String, ByVal gameValue As String, ByVal configsValue As String)
-        Registry.SetValue(Key, gameValue, Me.Game & "\")
+    Protected Sub StoreFolders(ByVal choice As String, ByVal gameValue As String, ByVal configsValue As String)
+        Registry.SetValue(Key, gameValue, Game & "\")
         Registry.SetValue(Key, configsValue, Configs & "\")
         ' Mono's Dir finds an empty folder as missing, so the configs folder holds a file.
         File.WriteAllText(Configs & "/notes.txt", "")
-        gamemode = game
+        gamemode = choice
     End Sub
 
     ''' <summary>Opens the manager for the stored game, as Game Selection does.</summary>
-    Friend Function OpenManager(ByVal game As String) As Form1
-        Dim values() As String = If(game = "skyrim", {"installed path", "ConfigsPathValue"},
-                                 If(game = "fallout4", {"installed path FO4", "ConfigsPathValueFO4"}, {"installed path W3", "ConfigsPathValueW3"}))
-        StoreFolders(game, values(0), values(1))
-        Registry.SetValue(Key, "AutoSelectGame", game)
+    Friend Function OpenManager(ByVal choice As String) As Form1
+        Dim values() As String = If(choice = "skyrim", {"installed path", "ConfigsPathValue"},
+                                 If(choice = "fallout4", {"installed path FO4", "ConfigsPathValueFO4"}, {"installed path W3", "ConfigsPathValueW3"}))
+        StoreFolders(choice, values(0), values(1))
+        Registry.SetValue(Key, "AutoSelectGame", choice)
         Forms.Form2.Show()
         Return Forms.Form1
     End Function
