@@ -91,10 +91,8 @@ Partial Public Class Form1
     Private Sub DeleteAllConfigsFromSet2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteAllConfigsFromSet2ToolStripMenuItem.Click
         Dim A As Integer
         For A = 6 To 10
-            ' Windows file names ignore case, so "slot6" here is the same folder as "Slot6". The
-            ' registry comparison below still uses the capitalised "Slot" form.
-            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
-            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "slot" & A)
+            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "Slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "Slot" & A)
             If gamemode = "skyrim" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "")
             If gamemode = "fallout4" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "")
             If gamemode = "witcher3" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "")
@@ -104,8 +102,8 @@ Partial Public Class Form1
     Private Sub DeleteAllConfigsFromSet3ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteAllConfigsFromSet3ToolStripMenuItem.Click
         Dim A As Integer
         For A = 11 To 15
-            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
-            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "slot" & A)
+            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "Slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "Slot" & A)
             If gamemode = "skyrim" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "")
             If gamemode = "fallout4" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "")
             If gamemode = "witcher3" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "")
@@ -115,8 +113,8 @@ Partial Public Class Form1
     Private Sub DeleteAllConfigsFromSet4ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteAllConfigsFromSet4ToolStripMenuItem.Click
         Dim A As Integer
         For A = 16 To 20
-            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
-            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "slot" & A)
+            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "Slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "Slot" & A)
             If gamemode = "skyrim" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "")
             If gamemode = "fallout4" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "")
             If gamemode = "witcher3" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "")
@@ -126,8 +124,8 @@ Partial Public Class Form1
     Private Sub DeleteAllConfigsFromSet5ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteAllConfigsFromSet5ToolStripMenuItem.Click
         Dim A As Integer
         For A = 21 To 25
-            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
-            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "slot" & A)
+            My.Computer.FileSystem.DeleteDirectory(ConfigsPath & "Slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            My.Computer.FileSystem.CreateDirectory(ConfigsPath & "Slot" & A)
             If gamemode = "skyrim" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\Skyrim", "Active Config", "")
             If gamemode = "fallout4" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\FO4", "Active Config", "")
             If gamemode = "witcher3" Then If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "") = "Slot" & A Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager\W3", "Active Config", "")

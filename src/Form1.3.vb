@@ -35,7 +35,7 @@ Partial Public Class Form1
 
             ElseIf Dir(ConfigsPath + slotnumber + "\injFX_Settings.h") <> "" Then
                 MessageBox.Show("          FXAA Injector")
-            ElseIf Dir(ConfigsPath + slotnumber + "\SweetFX_Settings.txt") <> "" Then
+            ElseIf Dir(ConfigsPath + slotnumber + "\SweetFX_settings.txt") <> "" Then
                 MessageBox.Show("            SweetFX")
             Else
 
@@ -59,7 +59,7 @@ Partial Public Class Form1
                 MessageBox.Show("                " & "ENB Series" & vbNewLine & vbNewLine & "         d3d11.dll" & "  v" & myFileVersion.FileVersion)
             ElseIf Dir(ConfigsPath + slotnumber + "\injFX_Settings.h") <> "" Then
                 MessageBox.Show("          FXAA Injector")
-            ElseIf Dir(ConfigsPath + slotnumber + "\SweetFX_Settings.txt") <> "" Then
+            ElseIf Dir(ConfigsPath + slotnumber + "\SweetFX_settings.txt") <> "" Then
                 MessageBox.Show("            SweetFX")
             ElseIf Dir(ConfigsPath + slotnumber + "\ReShade.fx") <> "" Then
                 If myFileVersion.FileDescription = "" Then

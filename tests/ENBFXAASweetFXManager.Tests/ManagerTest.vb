@@ -89,6 +89,12 @@ Public MustInherit Class ManagerTest
         Next
     End Sub
 
+    ''' <summary>Raises a protected On... event method of a control, as a user's action would.</summary>
+    Protected Shared Sub Raise(ByVal control As Object, ByVal method As String)
+        control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing) _
+            .Invoke(control, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Fails when a dialog that was meant to be answered never opened.</summary>
     Protected Sub AssertAllAnswered()
         Assert.Empty(answers)
