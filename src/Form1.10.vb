@@ -213,7 +213,7 @@ Partial Public Class Form1
         If Response = DialogResult.Yes Then
             ' The registry settings are removed before the folder prompt, so choosing No still
             ' removes them.
-            My.Computer.Registry.CurrentUser.DeleteSubKey("Software\ENB Manager")
+            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager")
             ' The folder comes from the text box because it shows the stored path with its
             ' trailing backslash.
             If Dir(ConfigDir.Text, FileAttribute.Directory) <> "" Then

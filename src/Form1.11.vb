@@ -8,9 +8,9 @@ Partial Public Class Form1
     Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will delete all files and registries associated with the Manager.", MsgBoxStyle.YesNo)
         If Response = vbYes Then
-            ' DeleteSubKey throws if the key is absent or still has subkeys, and nothing below it
-            ' then runs.
-            My.Computer.Registry.CurrentUser.DeleteSubKey("Software\ENB Manager")
+            ' The key goes with the per-game subkeys under it. DeleteSubKeyTree throws if the key
+            ' is absent, and nothing below it then runs.
+            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager")
             If Dir(ConfigDir.Text, vbDirectory) <> "" Then
                 Response = MsgBox("Remove saved configuration folders too?", MsgBoxStyle.YesNo)
                 If Response = vbYes Then
@@ -44,7 +44,7 @@ Partial Public Class Form1
     Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will delete all files and registries associated with the Manager.", MsgBoxStyle.YesNo)
         If Response = vbYes Then
-            My.Computer.Registry.CurrentUser.DeleteSubKey("Software\ENB Manager")
+            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager")
             If Dir(ConfigDir.Text, vbDirectory) <> "" Then
                 Response = MsgBox("Remove saved configuration folders too?", MsgBoxStyle.YesNo)
                 If Response = vbYes Then

@@ -444,14 +444,15 @@ Partial Public Class Form1
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DLLButton.Click
         ' Witcher 3 and Fallout 4 share the d3d11 folder. Any other gamemode, including an unset
-        ' one, opens the d3d9 folder.
+        ' one, opens the d3d9 folder. The folder name holds a space and a quote, so it is passed
+        ' in double quotes as one argument, as the ini editor passes its path.
         If gamemode = "witcher3" Then
-            Process.Start("explorer.exe", ConfigsPath & "Saved d3d11.dll's")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Saved d3d11.dll's""")
 
         ElseIf gamemode = "fallout4" Then
-            Process.Start("explorer.exe", ConfigsPath & "Saved d3d11.dll's")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Saved d3d11.dll's""")
         Else
-            Process.Start("explorer.exe", ConfigsPath & "Saved d3d9.dll's")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Saved d3d9.dll's""")
 
         End If
 

@@ -758,6 +758,7 @@ Partial Class Form1
         'ButtonLoadGame
         '
         Me.ButtonLoadGame.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.ButtonLoadGame.ContextMenuStrip = Me.ContextRunHigh
         Me.ButtonLoadGame.Cursor = System.Windows.Forms.Cursors.Hand
         Me.ButtonLoadGame.Location = New System.Drawing.Point(303, 357)
         Me.ButtonLoadGame.Name = "ButtonLoadGame"

@@ -12,9 +12,12 @@ Public MustInherit Class ManagerTest
     Protected ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "enb-" & Guid.NewGuid().ToString("N"))
     Protected ReadOnly Game As String = Root & "/game"
     Protected ReadOnly Configs As String = Root & "/configs"
+    ''' <summary>What stored folders end in: a backslash, as the folder dialogs store them.</summary>
+    Protected Ending As String = "\"
     ''' <summary>The text of every message box answered, in order.</summary>
     Protected ReadOnly Shown As New List(Of String)
     Private ReadOnly answers As New Queue(Of String)
+    Private ReadOnly unexpected As New List(Of String)
     Private WithEvents answerer As New Timer With {.Interval = 50}
 
     Protected Sub New()
@@ -23,6 +26,7 @@ Public MustInherit Class ManagerTest
         Directory.CreateDirectory(Configs)
         Environment.SetEnvironmentVariable("USERPROFILE", Root)
         Environment.SetEnvironmentVariable("EXPLORER_LOG", Root & "/explorer.log")
+        answerer.Start()
     End Sub
 
     Friend ReadOnly Property Forms As Global.ENB_FXAA_SweetFX_Manager.My.MyProject.MyForms
@@ -36,8 +40,8 @@ Public MustInherit Class ManagerTest
     ''' that game without asking.
     ''' </summary>
     Protected Sub StoreFolders(ByVal choice As String, ByVal gameValue As String, ByVal configsValue As String)
-        Registry.SetValue(Key, gameValue, Game & "\")
-        Registry.SetValue(Key, configsValue, Configs & "\")
+        Registry.SetValue(Key, gameValue, Game & Ending)
+        Registry.SetValue(Key, configsValue, Configs & Ending)
         ' Mono's Dir finds an empty folder as missing, so the configs folder holds a file.
         File.WriteAllText(Configs & "/notes.txt", "")
         gamemode = choice
@@ -61,17 +65,20 @@ Public MustInherit Class ManagerTest
         For Each reply As String In replies
             answers.Enqueue(reply)
         Next
-        answerer.Start()
     End Sub
 
     Private Sub answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerer.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
             Dim kind As String = form.GetType().Name
             If kind <> "MessageBoxForm" AndAlso kind <> "DialogForm" Then Continue For
-            If answers.Count = 0 Then Throw New InvalidOperationException("Unexpected dialog: " & form.Text)
-            Dim reply As String = answers.Dequeue()
-            If answers.Count = 0 Then answerer.Stop()
             Dim fields As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+            If answers.Count = 0 Then
+                ' A dialog the test did not expect is closed, so the test goes on to fail.
+                unexpected.Add(If(kind = "MessageBoxForm", CStr(form.GetType().GetField("msgbox_text", fields).GetValue(form)), form.Text))
+                form.Close()
+                Return
+            End If
+            Dim reply As String = answers.Dequeue()
             If kind = "MessageBoxForm" Then
                 Shown.Add(CStr(form.GetType().GetField("msgbox_text", fields).GetValue(form)))
                 form.Controls.OfType(Of Button)().First(Function(b) b.Text = reply).PerformClick()
@@ -90,9 +97,8 @@ Public MustInherit Class ManagerTest
     End Sub
 
     ''' <summary>Raises a protected On... event method of a control, as a user's action would.</summary>
-    Protected Shared Sub Raise(ByVal control As Object, ByVal method As String)
-        control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing) _
-            .Invoke(control, {EventArgs.Empty})
+    Protected Shared Sub Raise(ByVal control As Object, ByVal method As String, Optional ByVal args As EventArgs = Nothing)
+        control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {If(args, EventArgs.Empty)})
     End Sub
 
     ''' <summary>Fails when a dialog that was meant to be answered never opened.</summary>
@@ -110,5 +116,6 @@ Public MustInherit Class ManagerTest
             form.Dispose()
         Next
         Directory.Delete(Root, True)
+        Assert.Empty(unexpected)
     End Sub
 End Class
