@@ -36,12 +36,17 @@ Public Class SkyrimPrefsTests
         Assert.Equal("1", PrefsValue("bFloatPointRenderTarget"))
     End Sub
 
-    <Fact>
-    Public Sub EditorShowsTheValuesOfTheFile()
+    ''' <summary>Opens the editor from the manager's button, the file's float-point prompt declined.</summary>
+    Private Function OpenEditor() As inichecker
         WritePrefs("0")
         Answer("No")
         OpenManager("skyrim").ini_checker_button.PerformClick()
-        Dim editor As inichecker = Forms.inichecker
+        Return Forms.inichecker
+    End Function
+
+    <Fact>
+    Public Sub EditorShowsTheValuesOfTheFile()
+        Dim editor As inichecker = OpenEditor()
         Assert.True(editor.Visible)
         Assert.Equal({"0", "1", "0", "1", "0", "0", "4", "16"},
                      {editor.bFloatPointRenderTargetValue.Text, editor.treeshadowsvalue.Text, editor.LandShadowsValue.Text,
@@ -51,10 +56,7 @@ Public Class SkyrimPrefsTests
 
     <Fact>
     Public Sub EditorTogglesEachValueAndWritesTheListsKeepingTheOtherLines()
-        WritePrefs("0")
-        Answer("No")
-        OpenManager("skyrim").ini_checker_button.PerformClick()
-        Dim editor As inichecker = Forms.inichecker
+        Dim editor As inichecker = OpenEditor()
         Dim toggles = {Tuple.Create(editor.Button1, editor.bFloatPointRenderTargetValue, "bFloatPointRenderTarget"),
                        Tuple.Create(editor.Button2, editor.treeshadowsvalue, "bTreesReceiveShadows"),
                        Tuple.Create(editor.Button3, editor.LandShadowsValue, "bDrawLandShadows"),
