@@ -4,19 +4,13 @@ Imports ENB_FXAA_SweetFX_Manager
 Public Class DetectionTests
     Inherits ManagerTest
 
-    ''' <summary>A PE file that carries version info: the manager's own executable.</summary>
-    Private ReadOnly Versioned As String = GetType(Form1).Assembly.Location
-    Private ReadOnly Version As FileVersionInfo = FileVersionInfo.GetVersionInfo(GetType(Form1).Assembly.Location)
-
+    ''' <summary>Puts files and folders in the game folder, a .dll as a copy of the versioned file.</summary>
     Private Sub PutInGame(ByVal ParamArray names() As String)
         For Each name As String In names
             If name.EndsWith(".dll") Then
                 File.Copy(Versioned, Game & "/" & name)
-            ElseIf name.Contains(".") Then
-                File.WriteAllText(Game & "/" & name, name)
             Else
-                Directory.CreateDirectory(Game & "/" & name & "/inner")
-                File.WriteAllText(Game & "/" & name & "/inner/shader.fx", "")
+                Put(Game, name)
             End If
         Next
     End Sub

@@ -96,6 +96,23 @@ Public MustInherit Class ManagerTest
         Next
     End Sub
 
+    ''' <summary>A PE file that carries version info: the manager's own executable.</summary>
+    Protected ReadOnly Versioned As String = GetType(Form1).Assembly.Location
+    Protected ReadOnly Version As FileVersionInfo = FileVersionInfo.GetVersionInfo(GetType(Form1).Assembly.Location)
+
+    ''' <summary>Makes each named file (a name with a dot) or folder, holding a shader, in folder.</summary>
+    Protected Shared Sub Put(ByVal folder As String, ByVal ParamArray names() As String)
+        Directory.CreateDirectory(folder)
+        For Each name As String In names
+            If name.Contains(".") Then
+                File.WriteAllText(folder & "/" & name, name)
+            Else
+                Directory.CreateDirectory(folder & "/" & name)
+                File.WriteAllText(folder & "/" & name & "/shader.fx", name)
+            End If
+        Next
+    End Sub
+
     ''' <summary>Raises a protected On... event method of a control, as a user's action would.</summary>
     Protected Shared Sub Raise(ByVal control As Object, ByVal method As String, Optional ByVal args As EventArgs = Nothing)
         control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {If(args, EventArgs.Empty)})

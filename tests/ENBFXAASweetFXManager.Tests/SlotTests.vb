@@ -3,21 +3,6 @@ Imports ENB_FXAA_SweetFX_Manager
 Public Class SlotTests
     Inherits ManagerTest
 
-    Private ReadOnly Versioned As String = GetType(Form1).Assembly.Location
-    Private ReadOnly Version As FileVersionInfo = FileVersionInfo.GetVersionInfo(GetType(Form1).Assembly.Location)
-
-    Private Sub Put(ByVal folder As String, ByVal ParamArray names() As String)
-        Directory.CreateDirectory(folder)
-        For Each name As String In names
-            If name.Contains(".") Then
-                File.WriteAllText(folder & "/" & name, name)
-            Else
-                Directory.CreateDirectory(folder & "/" & name)
-                File.WriteAllText(folder & "/" & name & "/shader.fx", name)
-            End If
-        Next
-    End Sub
-
     ''' <summary>Shows a row's save, load and delete buttons, as the pointer on its name box does.</summary>
     Private Sub Hover(ByVal box As TextBox)
         Raise(box, "OnMouseEnter")
