@@ -51,7 +51,7 @@ Partial Public Class Form1
         If Response = DialogResult.OK Then
             ' Explorer opens the file with its associated program instead of the manager parsing
             ' it here.
-            System.Diagnostics.Process.Start("explorer.exe", ConfigsPath & "files.txt")
+            System.Diagnostics.Process.Start("explorer.exe", """" & ConfigsPath & "files.txt""")
         End If
     End Sub
 

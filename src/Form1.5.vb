@@ -398,13 +398,13 @@ Partial Public Class Form1
         Process.Start("http://www.nexusmods.com/skyrim/mods/7804")
     End Sub
     ''' <summary>
-    ''' Double-clicking opens the shown folder in Explorer, using the textbox text exactly as it
-    ''' stands.
+    ''' Double-clicking opens the shown folder in Explorer, quoted and without a last backslash,
+    ''' which would escape the closing quote.
     ''' </summary>
     Private Sub TextBox2_click(sender As System.Object, e As System.EventArgs) Handles GameDir.DoubleClick
-        Process.Start("explorer.exe", GameDir.Text)
+        Process.Start("explorer.exe", """" & GameDir.Text.TrimEnd("\"c) & """")
     End Sub
     Private Sub ConfigDir_click(sender As Object, e As EventArgs) Handles ConfigDir.DoubleClick
-        Process.Start("explorer.exe", ConfigDir.Text)
+        Process.Start("explorer.exe", """" & ConfigDir.Text.TrimEnd("\"c) & """")
     End Sub
 End Class

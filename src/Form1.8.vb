@@ -355,90 +355,90 @@ Partial Public Class Form1
     Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
         ' The same slot mapping as CheckBox1. A ConfigSet outside 1..5 opens nothing.
         If ConfigSet = 1 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot1")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot1""")
         End If
         If ConfigSet = 2 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot6")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot6""")
         End If
         If ConfigSet = 3 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot11")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot11""")
         End If
         If ConfigSet = 4 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot16")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot16""")
         End If
         If ConfigSet = 5 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot21")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot21""")
         End If
     End Sub
 
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
         If ConfigSet = 1 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot2")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot2""")
         End If
         If ConfigSet = 2 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot7")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot7""")
         End If
         If ConfigSet = 3 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot12")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot12""")
         End If
         If ConfigSet = 4 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot17")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot17""")
         End If
         If ConfigSet = 5 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot22")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot22""")
         End If
     End Sub
 
     Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
         If ConfigSet = 1 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot3")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot3""")
         End If
         If ConfigSet = 2 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot8")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot8""")
         End If
         If ConfigSet = 3 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot13")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot13""")
         End If
         If ConfigSet = 4 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot18")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot18""")
         End If
         If ConfigSet = 5 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot23")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot23""")
         End If
     End Sub
 
     Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
         If ConfigSet = 1 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot4")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot4""")
         End If
         If ConfigSet = 2 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot9")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot9""")
         End If
         If ConfigSet = 3 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot14")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot14""")
         End If
         If ConfigSet = 4 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot19")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot19""")
         End If
         If ConfigSet = 5 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot24")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot24""")
         End If
     End Sub
     Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
         If ConfigSet = 1 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot5")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot5""")
         End If
         If ConfigSet = 2 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot10")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot10""")
         End If
         If ConfigSet = 3 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot15")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot15""")
         End If
         If ConfigSet = 4 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot20")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot20""")
         End If
         If ConfigSet = 5 Then
-            Process.Start("explorer.exe", ConfigsPath & "Slot25")
+            Process.Start("explorer.exe", """" & ConfigsPath & "Slot25""")
         End If
     End Sub
 

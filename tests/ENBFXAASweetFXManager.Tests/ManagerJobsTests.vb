@@ -14,12 +14,11 @@ Public Class ManagerJobsTests
 
     <Fact>
     Public Sub FoldersAndFilesOpenInExplorer()
-        Ending = "/"
         Dim manager As Form1 = OpenManager("fallout4")
         Raise(manager.GameDir, "OnDoubleClick")
-        AssertExplorerOpened(Game & "/")
+        AssertExplorerOpened(Game)
         Raise(manager.ConfigDir, "OnDoubleClick")
-        AssertExplorerOpened(Configs & "/")
+        AssertExplorerOpened(Configs)
         manager.Set2button.PerformClick()
         Raise(manager.Label4, "OnClick")
         AssertExplorerOpened(Configs & "/Slot8")

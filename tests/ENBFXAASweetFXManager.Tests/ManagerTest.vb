@@ -12,8 +12,6 @@ Public MustInherit Class ManagerTest
     Protected ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "enb-" & Guid.NewGuid().ToString("N"))
     Protected ReadOnly Game As String = Root & "/game"
     Protected ReadOnly Configs As String = Root & "/configs"
-    ''' <summary>What stored folders end in: a backslash, as the folder dialogs store them.</summary>
-    Protected Ending As String = "\"
     ''' <summary>The text of every message box answered, in order.</summary>
     Protected ReadOnly Shown As New List(Of String)
     Private ReadOnly answers As New Queue(Of String)
@@ -36,12 +34,12 @@ Public MustInherit Class ManagerTest
     End Property
 
     ''' <summary>
-    ''' Stores the game and configs folders as the folder dialogs do, so the manager opens for
-    ''' that game without asking.
+    ''' Stores the game and configs folders as the folder dialogs do, ending in a backslash, so the
+    ''' manager opens for that game without asking.
     ''' </summary>
     Protected Sub StoreFolders(ByVal choice As String, ByVal gameValue As String, ByVal configsValue As String)
-        Registry.SetValue(Key, gameValue, Game & Ending)
-        Registry.SetValue(Key, configsValue, Configs & Ending)
+        Registry.SetValue(Key, gameValue, Game & "\")
+        Registry.SetValue(Key, configsValue, Configs & "\")
         ' Mono's Dir finds an empty folder as missing, so the configs folder holds a file.
         File.WriteAllText(Configs & "/notes.txt", "")
         gamemode = choice
