@@ -136,9 +136,6 @@ int WritePrivateProfileStringA(const char *section, const char *key, const char 
     const char *line, *section_end, *newline = "\r\n";
     char *text, *name;
     FILE *out;
-    /* All three null: Windows flushes its cache of the file; nothing is cached here. */
-    if (!section && !key && !value)
-        return 0;
     if (!section || !key || !value || !file)
         return 0;
     text = read_file(file, &length);

@@ -70,15 +70,16 @@ Public MustInherit Class ManagerTest
             Dim kind As String = form.GetType().Name
             If kind <> "MessageBoxForm" AndAlso kind <> "DialogForm" Then Continue For
             Dim fields As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+            Dim text As String = If(kind = "MessageBoxForm", CStr(form.GetType().GetField("msgbox_text", fields).GetValue(form)), form.Text)
             If answers.Count = 0 Then
                 ' A dialog the test did not expect is closed, so the test goes on to fail.
-                unexpected.Add(If(kind = "MessageBoxForm", CStr(form.GetType().GetField("msgbox_text", fields).GetValue(form)), form.Text))
+                unexpected.Add(text)
                 form.Close()
                 Return
             End If
             Dim reply As String = answers.Dequeue()
             If kind = "MessageBoxForm" Then
-                Shown.Add(CStr(form.GetType().GetField("msgbox_text", fields).GetValue(form)))
+                Shown.Add(text)
                 form.Controls.OfType(Of Button)().First(Function(b) b.Text = reply).PerformClick()
             Else
                 Dim dialog As Object = form.GetType().GetField("owner", fields).GetValue(form)
@@ -96,7 +97,7 @@ Public MustInherit Class ManagerTest
 
     ''' <summary>A PE file that carries version info: the manager's own executable.</summary>
     Protected ReadOnly Versioned As String = GetType(Form1).Assembly.Location
-    Protected ReadOnly Version As FileVersionInfo = FileVersionInfo.GetVersionInfo(GetType(Form1).Assembly.Location)
+    Protected ReadOnly Version As FileVersionInfo = FileVersionInfo.GetVersionInfo(Versioned)
 
     ''' <summary>Makes each named file (a name with a dot) or folder, holding a shader, in folder.</summary>
     Protected Shared Sub Put(ByVal folder As String, ByVal ParamArray names() As String)
