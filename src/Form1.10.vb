@@ -213,7 +213,7 @@ Partial Public Class Form1
         If Response = DialogResult.Yes Then
             ' The registry settings are removed before the folder prompt, so choosing No still
             ' removes them.
-            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager")
+            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager", False)
             ' The folder comes from the text box because it shows the stored path with its
             ' trailing backslash.
             If Dir(ConfigDir.Text, FileAttribute.Directory) <> "" Then
@@ -231,8 +231,8 @@ Partial Public Class Form1
                     Next
                     If Dir(ConfigDir.Text & "files.txt") <> "" Then Kill(ConfigDir.Text & "files.txt")
                 End If
-                Close()
             End If
+            Close()
         End If
     End Sub
 

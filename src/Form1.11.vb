@@ -8,9 +8,9 @@ Partial Public Class Form1
     Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will delete all files and registries associated with the Manager.", MsgBoxStyle.YesNo)
         If Response = vbYes Then
-            ' The key goes with the per-game subkeys under it. DeleteSubKeyTree throws if the key
-            ' is absent, and nothing below it then runs.
-            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager")
+            ' The key goes with the per-game subkeys under it. A key that is already gone is no
+            ' error, so the folder cleanup below still runs.
+            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager", False)
             If Dir(ConfigDir.Text, vbDirectory) <> "" Then
                 Response = MsgBox("Remove saved configuration folders too?", MsgBoxStyle.YesNo)
                 If Response = vbYes Then
@@ -26,10 +26,10 @@ Partial Public Class Form1
                     Next
                     If Dir(ConfigDir.Text & "files.txt", FileAttribute.Normal) <> "" Then Kill(ConfigDir.Text & "files.txt")
                 End If
-                ' The form closes whether or not folders were removed, but stays open when the
-                ' config directory is missing.
-                Me.Close()
             End If
+            ' The form closes whether or not folders were removed, also when the config directory
+            ' is missing.
+            Me.Close()
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Partial Public Class Form1
     Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will delete all files and registries associated with the Manager.", MsgBoxStyle.YesNo)
         If Response = vbYes Then
-            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager")
+            My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager", False)
             If Dir(ConfigDir.Text, vbDirectory) <> "" Then
                 Response = MsgBox("Remove saved configuration folders too?", MsgBoxStyle.YesNo)
                 If Response = vbYes Then
@@ -56,8 +56,8 @@ Partial Public Class Form1
                     Next
                     If Dir(ConfigDir.Text & "files.txt", FileAttribute.Normal) <> "" Then Kill(ConfigDir.Text & "files.txt")
                 End If
-                Me.Close()
             End If
+            Me.Close()
         End If
     End Sub
 

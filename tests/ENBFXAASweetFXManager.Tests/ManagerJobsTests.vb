@@ -100,12 +100,16 @@ Public Class ManagerJobsTests
     End Sub
 
     <Theory>
-    <InlineData("link")>
-    <InlineData("button")>
-    <InlineData("menu")>
-    Public Sub UninstallRemovesTheSettingsAndTheManagersFolders(ByVal entry As String)
+    <InlineData("link", True)>
+    <InlineData("button", True)>
+    <InlineData("menu", True)>
+    <InlineData("link", False)>
+    <InlineData("button", False)>
+    <InlineData("menu", False)>
+    Public Sub UninstallRemovesTheSettingsAndTheManagersFolders(ByVal entry As String, ByVal settingsStored As Boolean)
         Dim manager As Form1 = OpenManager("fallout4")
         Registry.SetValue(Key & "\FO4", "Active Config", "Slot1")
+        If Not settingsStored Then Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ENB Manager")
         Answer("Yes", "Yes")
         Select Case entry
             Case "link" : Raise(manager.LinkLabel5, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(manager.LinkLabel5.Links(0)))
