@@ -171,7 +171,7 @@ Partial Public Class Form1
         sb.AppendLine("@echo")
         ' The folder is quoted so paths with spaces survive. gamename is not quoted, so it must
         ' contain no spaces.
-        sb.AppendLine("start /d """ & GameDir.Text & """ " & gamename & " /high")
+        sb.AppendLine("start /high /d """ & GameDir.Text & """ " & gamename)
         ' Any existing rungame.bat in the game folder is overwritten here and deleted afterwards.
         System.IO.File.WriteAllText(GameDir.Text & "rungame.bat", sb.ToString)
         System.Diagnostics.Process.Start(GameDir.Text & "rungame.bat")

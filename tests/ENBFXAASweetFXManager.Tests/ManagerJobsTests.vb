@@ -63,7 +63,7 @@ Public Class ManagerJobsTests
         Assert.Same(manager.ContextRunHigh, manager.ButtonLoadGame.ContextMenuStrip)
         Assert.Equal("@echo" & Environment.NewLine & "start /d """ & Game & "\"" skse_loader.exe" & Environment.NewLine, Launch(manager, False))
         File.WriteAllText(Game & "/SBW.exe", "")
-        Assert.Contains("""" & Game & "\"" SBW.exe /high", Launch(manager, True))
+        Assert.Contains("start /high /d """ & Game & "\"" SBW.exe" & Environment.NewLine, Launch(manager, True))
     End Sub
 
     <Fact>
@@ -75,7 +75,7 @@ Public Class ManagerJobsTests
         Assert.Equal("Game launchers not found", Shown(0))
         File.WriteAllText(Game & "/fose_loader.exe", "")
         File.WriteAllText(Game & "/Fallout4.exe", "")
-        Assert.Contains(" fose_loader.exe /high", Launch(manager, True))
+        Assert.Contains("start /high /d """ & Game & "\"" fose_loader.exe" & Environment.NewLine, Launch(manager, True))
     End Sub
 
     <Fact>
