@@ -210,7 +210,7 @@ Partial Public Class Form1
 
 
         feedback.Text = ""
-        Dim myroot As String = GameDir.Text
+        Dim myroot As String = GameDir.Text & "\"
         Dim nbrdeleted As Integer = 0
         ' RefreshDetection stays off after this; only CheckerTimer is switched on at the end.
         RefreshDetection.Enabled = False
@@ -225,8 +225,8 @@ Partial Public Class Form1
             Do While objReader0.Peek() <> -1 'if empty = -1
 
                 Dim readfiles As String = objReader0.ReadLine()
-                ' GameDir.Text ends with a backslash (set in GameDirButton_Click), so list entries
-                ' are bare names relative to the game folder.
+                ' myroot ends with a backslash even when GameDir.Text was typed without one, so
+                ' list entries are bare names relative to the game folder.
                 If Dir(myroot + readfiles) <> "" Then 'if the file exists
                     If readfiles = "d3d9.dll" Then 'd3d9.dll file gets special treatment
                         Dim myFileVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(myroot + "\d3d9.dll")
@@ -395,7 +395,7 @@ Partial Public Class Form1
     ''' falls to the last branch, so it is removed even when the DLLs are kept.
     ''' </summary>
     Public Sub remover_fileslist()
-        Dim myroot As String = GameDir.Text
+        Dim myroot As String = GameDir.Text & "\"
         Dim filesfilename As String = ConfigsPath + "files.txt"
         If IO.File.Exists(filesfilename) Then
             Dim objReader0 As New System.IO.StreamReader(filesfilename)

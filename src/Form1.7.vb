@@ -354,7 +354,7 @@ Partial Public Class Form1
         Dim filelist As String
         Dim filesdetected As Boolean
 
-        gamedirectory = GameDir.Text
+        gamedirectory = GameDir.Text & "\"
         filelist = ConfigsPath & "files.txt"
         If File.Exists(filelist) Then
             Dim reader As New StreamReader(filelist)

@@ -31,6 +31,7 @@ Public Class SlotTests
         Assert.Equal(Drawing.SystemColors.Highlight, manager.Label3.BackColor)
 
         File.WriteAllText(Game & "/enbseries.ini", "changed")
+        manager.GameDir.Text = Game
         Answer("Yes")
         manager.savebutton2.PerformClick()
         Assert.Equal("Config Slot 2 is already in use. Do you wish to overwite it?", Shown(1))
