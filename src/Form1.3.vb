@@ -392,7 +392,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Removes the listed items the same way but keeps no copies, no log and no count. enbhost.exe
-    ''' falls to the last branch, so it is removed even when the DLLs are kept.
+    ''' is kept with the DLLs, as the kept d3d9.dll needs it.
     ''' </summary>
     Public Sub remover_fileslist()
         Dim myroot As String = GameDir.Text & "\"
@@ -414,7 +414,7 @@ Partial Public Class Form1
                             My.Computer.FileSystem.DeleteDirectory(myroot + readfiles, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         End If
                     End If
-                ElseIf readfiles = "d3d9.dll" Then
+                ElseIf readfiles = "d3d9.dll" Or readfiles = "enbhost.exe" Then
                     If CheckBoxd3d9.Checked = True Then
                     Else
 

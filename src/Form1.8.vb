@@ -69,11 +69,12 @@ Partial Public Class Form1
                                         End If
                                     End If
 
-                                ElseIf nextfile = "d3d9.dll" Then
+                                ElseIf nextfile = "d3d9.dll" Or nextfile = "enbhost.exe" Then
 
                                     If CheckBoxd3d9.Checked = True Then
                                         ' Same rule as for d3d11.dll. A ticked box keeps an
-                                        ' existing d3d9.dll in the game folder.
+                                        ' existing d3d9.dll, and the enbhost.exe it needs, in the
+                                        ' game folder.
                                         If File.Exists(GameDir.Text & "\" & nextfile) Then
 
                                         ElseIf File.Exists(ConfigsPath & slotnumber & "\" & nextfile) Then
@@ -143,7 +144,7 @@ Partial Public Class Form1
                                     End If
                                 End If
 
-                            ElseIf nextfile = "d3d9.dll" Then
+                            ElseIf nextfile = "d3d9.dll" Or nextfile = "enbhost.exe" Then
 
                                 If CheckBoxd3d9.Checked = True Then
                                     If File.Exists(GameDir.Text & "\" & nextfile) Then

@@ -75,7 +75,8 @@ Public Class SlotTests
     <Fact>
     Public Sub LoadKeepsTheGamesOwnDllWhenAsked()
         Put(Game, "d3d11.dll")
-        Put(Configs & "/Slot1", "enbseries.ini")
+        Put(Configs & "/Slot1", "enbseries.ini", "enbhost.exe")
+        File.WriteAllText(Game & "/enbhost.exe", "the game's")
         File.Copy(Versioned, Configs & "/Slot1/d3d11.dll")
         Dim manager As Form1 = OpenManager("fallout4")
         manager.CheckBoxd3d9.Checked = True
@@ -83,6 +84,7 @@ Public Class SlotTests
         Answer("Yes")
         manager.loadbutton1.PerformClick()
         Assert.Equal("d3d11.dll", File.ReadAllText(Game & "/d3d11.dll"))
+        Assert.Equal("the game's", File.ReadAllText(Game & "/enbhost.exe"))
         Assert.True(File.Exists(Game & "/enbseries.ini"))
     End Sub
 
