@@ -23,9 +23,9 @@ Partial Public Class Form1
                     ' are left untouched, and the file list is not used.
                     Response = MsgBox("        Load ONLY the 'ReShade' folder?", MsgBoxStyle.YesNo)
                     If Response = 6 Then
-                        ' The old folder goes to the recycle bin before the slot's ReShade folder
-                        ' is copied in with overwrite on.
-                        My.Computer.FileSystem.DeleteDirectory(gamedir1 & "\ReShade", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        ' The old folder, if any, goes to the recycle bin before the slot's
+                        ' ReShade folder is copied in with overwrite on.
+                        If Dir(gamedir1 & "\ReShade", vbDirectory) <> "" Then My.Computer.FileSystem.DeleteDirectory(gamedir1 & "\ReShade", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         My.Computer.FileSystem.CopyDirectory(ConfigsPath & slotnumber & "\ReShade", GameDir.Text & "\ReShade", True)
                         feedback.Text = "CONFIG '" & slottext & "' LOADED"
                     Else

@@ -100,12 +100,16 @@ Public Class SlotTests
         Assert.Equal("        Load ONLY the 'ReShade' folder?", Shown(1))
         Assert.Equal({"ReShade", "dxgi.dll"}, Entries(Game))
         Assert.Equal("slot", File.ReadAllText(Game & "/ReShade/preset.ini"))
+        Directory.Delete(Game & "/ReShade", True)
+        Answer("Yes", "Yes")
+        manager.loadbutton1.PerformClick()
+        Assert.Equal("slot", File.ReadAllText(Game & "/ReShade/preset.ini"))
 
         Hover(manager.Slot2TB)
         Answer("OK")
         manager.loadbutton2.PerformClick()
         AssertAllAnswered()
-        Assert.Equal("      Config 'Slot 2' is empty", Shown(2))
+        Assert.Equal("      Config 'Slot 2' is empty", Shown(4))
     End Sub
 
     <Fact>
