@@ -476,11 +476,11 @@ Partial Public Class Form1
                 ' If no list exists yet, dropped items are ignored without a message.
                 If Dir(ConfigsPath + "files.txt") <> "" Then
 
-                    Dim filesread As String = System.IO.File.ReadAllText(ConfigsPath + "files.txt")
-                    ' This is a case-sensitive substring search over the whole list. A name that
+                    Dim filesread As String() = System.IO.File.ReadAllLines(ConfigsPath + "files.txt")
+                    ' This is a case-sensitive search for a whole line of the list, so a name that
                     ' appears inside a longer listed name, such as "enb" within "enbseries.ini",
-                    ' is treated as already present.
-                    Dim fileindex As Integer = filesread.IndexOf(System.IO.Path.GetFileName(thefilesandfoldersnames))
+                    ' is still added.
+                    Dim fileindex As Integer = Array.IndexOf(filesread, System.IO.Path.GetFileName(thefilesandfoldersnames))
 
                     ' Only an exact "Data" name is refused; other casings get through.
                     If System.IO.Path.GetFileName(thefilesandfoldersnames) = "Data" Then
