@@ -90,6 +90,7 @@ Partial Public Class Form1
                 Dim readfiles As String = objReader.ReadLine()
 
             Loop
+            objReader.Close()
         End If
     End Sub
 

@@ -501,8 +501,7 @@ Partial Public Class Form1
                     File.Copy(ConfigsPath & slotnumber & "\d3d11.dll", GameDir.Text & "\d3d11.dll")
                 End If
             End If
-            ' This tests ProductVersion, but the text below shows FileVersion.
-            If FileVersion.ProductVersion = "" Then
+            If FileVersion.FileVersion = "" Then
                 feedback.Text = "d3d11.dll LOADED"
             Else
                 feedback.Text = "d3d11.dll v" & FileVersion.FileVersion & " LOADED"

@@ -149,10 +149,10 @@ Public Class inichecker
                 inistats()
             Else
                 MessageBox.Show("Unable to locate 'SkyrimPrefs.ini'" & vbNewLine & vbNewLine & "Please select the location for 'SkyrimPrefs.ini'")
-                OpenFileDialog1.ShowDialog()
-                ' Only the registry is updated here; myIniFile keeps the old path for this
-                ' instance, which is why the user is asked to reopen the editor.
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
+                ' Only the registry is updated here, and only for a chosen file; myIniFile keeps
+                ' the old path for this instance, which is why the user is asked to reopen the
+                ' editor.
+                If OpenFileDialog1.ShowDialog() = DialogResult.OK Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
                 MsgBox("For first time setups for non-default .ini locations, please close and reopen the .ini editor to initialise new values.")
             End If
         End If
@@ -173,8 +173,7 @@ Public Class inichecker
                 inistats()
             Else
                 MessageBox.Show("Unable to locate 'SkyrimPrefs.ini'" & vbNewLine & vbNewLine & "Please select the location for 'SkyrimPrefs.ini'")
-                OpenFileDialog1.ShowDialog()
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
+                If OpenFileDialog1.ShowDialog() = DialogResult.OK Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
                 MsgBox("For first time setups for non-default .ini locations, please close and reopen the .ini editor to initialise new values.")
             End If
         End If
@@ -345,10 +344,10 @@ Public Class inichecker
         ' found or not a boolean.
         Public Function GetBoolean(ByVal Section As String, _
           ByVal Key As String, ByVal [Default] As Boolean) As Boolean
-            ' The default is passed through CInt, so True becomes -1. Only a stored value of
-            ' exactly 1 returns True.
+            ' The default is passed through CInt, so True becomes -1. Any stored value other
+            ' than 0 returns True.
             Return (GetPrivateProfileInt(Section, Key, CInt([Default]), _
-              strFilename) = 1)
+              strFilename) <> 0)
         End Function
 
         ' Writes a string to the INI file.
