@@ -251,7 +251,7 @@ Partial Public Class Form1
         My.Computer.FileSystem.CreateDirectory(ConfigsPath & slotnumber)
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ini_checker_button.Click
+    Private Sub ini_checker_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ini_checker_button.Click
         inichecker.Show()
     End Sub
 
@@ -443,7 +443,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DLLButton.Click
+    Private Sub DLLButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DLLButton.Click
         ' Witcher 3 and Fallout 4 share the d3d11 folder. Any other gamemode, including an unset
         ' one, opens the d3d9 folder. The folder name holds a space and a quote, so it is passed
         ' in double quotes as one argument, as the ini editor passes its path.

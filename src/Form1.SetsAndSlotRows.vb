@@ -64,7 +64,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Group 2 is slots 6 to 10. Row 1 shows slot6name.txt and row 5 shows slot10name.txt.
     ''' </summary>
-    Private Sub Set2button_Click_1(sender As Object, e As EventArgs) Handles Set2button.Click
+    Private Sub Set2button_Click(sender As Object, e As EventArgs) Handles Set2button.Click
         Set1button.Font = New Font(Set1button.Font, FontStyle.Regular)
         Set2button.Font = New Font(Set1button.Font, FontStyle.Bold)
         Set3button.Font = New Font(Set1button.Font, FontStyle.Regular)

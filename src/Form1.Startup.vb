@@ -401,7 +401,7 @@ Partial Public Class Form1
     ''' Double-clicking opens the shown folder in Explorer, quoted and without a last backslash,
     ''' which would escape the closing quote.
     ''' </summary>
-    Private Sub TextBox2_click(sender As System.Object, e As System.EventArgs) Handles GameDir.DoubleClick
+    Private Sub GameDir_click(sender As System.Object, e As System.EventArgs) Handles GameDir.DoubleClick
         Process.Start("explorer.exe", """" & GameDir.Text.TrimEnd("\"c) & """")
     End Sub
     Private Sub ConfigDir_click(sender As Object, e As EventArgs) Handles ConfigDir.DoubleClick

@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Uninstall removes the registry key first, then offers to remove folders only if the config
-    ''' directory exists. Button4_Click_1 runs the same steps, so keep the two in step.
+    ''' directory exists. Button4_Click runs the same steps, so keep the two in step.
     ''' </summary>
     Private Sub LinkLabel5_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel5.LinkClicked
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will delete all files and registries associated with the Manager.", MsgBoxStyle.YesNo)
@@ -41,7 +41,7 @@ Partial Public Class Form1
         Instructions.Show()
     End Sub
 
-    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will delete all files and registries associated with the Manager.", MsgBoxStyle.YesNo)
         If Response = vbYes Then
             My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager", False)
