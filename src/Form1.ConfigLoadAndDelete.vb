@@ -17,12 +17,12 @@ Partial Public Class Form1
         ' changes.
         If Dir(ConfigsPath & slotnumber & "\*.*") <> "" Or Dir(ConfigsPath & slotnumber & "\" & nextfile, vbDirectory) <> "" Then
             Response = MsgBox("Loading the config will replace any currently installed configurations." & ControlChars.NewLine & ControlChars.NewLine & "Are you sure you want to load Config '" & slottext & "'?", MsgBoxStyle.YesNo)
-            If Response = 6 Then
+            If Response = vbYes Then
                 If Dir(ConfigsPath & slotnumber & "\ReShade", vbDirectory) <> "" Then
                     ' Answering Yes replaces only the game's ReShade folder. All other game files
                     ' are left untouched, and the file list is not used.
                     Response = MsgBox("        Load ONLY the 'ReShade' folder?", MsgBoxStyle.YesNo)
-                    If Response = 6 Then
+                    If Response = vbYes Then
                         ' The old folder, if any, goes to the recycle bin before the slot's
                         ' ReShade folder is copied in with overwrite on.
                         If Dir(gamedir1 & "\ReShade", vbDirectory) <> "" Then My.Computer.FileSystem.DeleteDirectory(gamedir1 & "\ReShade", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
@@ -205,7 +205,7 @@ Partial Public Class Form1
         If Dir(ConfigsPath & slotnumber & "\", vbDirectory) <> "" Then
 
             Response = MsgBox("Are you sure you want to delete Config " & slottext & "?", MsgBoxStyle.YesNo)
-            If Response = 6 Then
+            If Response = vbYes Then
                 ' The feedback text is set before deleteconfig runs.
                 CheckerTimer.Enabled = True
                 feedback.Text = "CONFIG " & slottext & " DELETED"
@@ -213,7 +213,7 @@ Partial Public Class Form1
             End If
         ElseIf Dir(ConfigsPath & slotnumber & "\*.*", vbNormal) <> "" Then
             Response = MsgBox("Are you sure you want to delete Config " & slottext & "?", MsgBoxStyle.YesNo)
-            If Response = 6 Then
+            If Response = vbYes Then
                 CheckerTimer.Enabled = True
                 feedback.Text = "CONFIG " & slottext & " DELETED"
                 deleteconfig()
@@ -467,7 +467,7 @@ Partial Public Class Form1
             Dim FileVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(ConfigsPath & slotnumber & "\d3d9.dll")
             If Dir(GameDir.Text & "\d3d9.dll", vbNormal) <> "" Then
                 Response = MsgBox("There already is a 'd3d9.dll' in '" & GameDir.Text & "'. Replace it with this one?", MsgBoxStyle.YesNo)
-                If Response = 6 Then
+                If Response = vbYes Then
                     If File.Exists(ConfigsPath & slotnumber & "\d3d9.dll") Then
                         ' The existing file is deleted first because File.Copy below is called
                         ' without overwrite and would throw on an existing target.
@@ -490,7 +490,7 @@ Partial Public Class Form1
             Dim FileVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(ConfigsPath & slotnumber & "\d3d11.dll")
             If Dir(GameDir.Text & "\d3d11.dll", vbNormal) <> "" Then
                 Response = MsgBox("There already is a 'd3d11.dll' in '" & GameDir.Text & "'. Replace it with this one?", MsgBoxStyle.YesNo)
-                If Response = 6 Then
+                If Response = vbYes Then
                     If File.Exists(ConfigsPath & slotnumber & "\d3d11.dll") Then
                         Kill(GameDir.Text & "\d3d11.dll")
                         File.Copy(ConfigsPath & slotnumber & "\d3d11.dll", GameDir.Text & "\d3d11.dll")

@@ -208,9 +208,7 @@ Partial Public Class Form1
 
     Private Sub UninstallManagerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UninstallManagerToolStripMenuItem.Click
         Response = MsgBox("Are you sure you want to Uninstall the Manager?" & vbCrLf & vbCrLf & "This will remove all files and folders associated with the Manager.", MsgBoxStyle.YesNo)
-        ' MsgBox returns MsgBoxResult, but MsgBoxResult.Yes and DialogResult.Yes both equal 6, so
-        ' this comparison works.
-        If Response = DialogResult.Yes Then
+        If Response = vbYes Then
             ' The registry settings are removed before the folder prompt, so choosing No still
             ' removes them.
             My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ENB Manager", False)
@@ -218,7 +216,7 @@ Partial Public Class Form1
             ' trailing backslash.
             If Dir(ConfigDir.Text, FileAttribute.Directory) <> "" Then
                 Response = MsgBox("Remove configuration folders too?" & vbCrLf & vbCrLf & "This includes any saved configs.", MsgBoxStyle.YesNo)
-                If Response = DialogResult.Yes Then
+                If Response = vbYes Then
                     ' Only the names the manager creates are removed: the saved dll folders, Slot
                     ' Names, Slot1 to Slot25 and files.txt. The storage folder itself and any
                     ' other content stay.

@@ -140,8 +140,7 @@ Partial Public Class Form1
             ' "1", leaves the file alone.
             If MyIni2.GetString("Display", "bFloatPointRenderTarget", "") = "0" Then
                 Response = MsgBox("'bFloatPointRenderTarget = 0' in your 'SkyrimPrefs.ini'. For ENB to work correctly, it is recommended that this value is set to '1'." & vbNewLine & vbNewLine & "Set 'bFloatPointRenderTarget = 1'?", vbYesNo)
-                ' 6 is the MsgBox result for Yes.
-                If Response = 6 Then
+                If Response = vbYes Then
                     MyIni2.WriteString("Display", "bFloatPointRenderTarget", "1")
                 End If
             End If
