@@ -220,12 +220,12 @@ Partial Public Class Form1
                     ' Only the names the manager creates are removed: the saved dll folders, Slot
                     ' Names, Slot1 to Slot25 and files.txt. The storage folder itself and any
                     ' other content stay.
-                    If Dir(ConfigDir.Text & "Saved d3d9.dll's", FileAttribute.Directory) <> "" Then my.computer.filesystem.DeleteDirectory(ConfigDir.Text & "Saved d3d9.dll's", FileIO.DeleteDirectoryOption.DeleteAllContents)
-                    If Dir(ConfigDir.Text & "Saved d3d11.dll's", FileAttribute.Directory) <> "" Then my.computer.filesystem.DeleteDirectory(ConfigDir.Text & "Saved d3d11.dll's", FileIO.DeleteDirectoryOption.DeleteAllContents)
-                    If Dir(ConfigDir.Text & "Slot Names", FileAttribute.Directory) <> "" Then my.computer.filesystem.DeleteDirectory(ConfigDir.Text & "Slot Names", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    If Dir(ConfigDir.Text & "Saved d3d9.dll's", FileAttribute.Directory) <> "" Then My.Computer.FileSystem.DeleteDirectory(ConfigDir.Text & "Saved d3d9.dll's", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    If Dir(ConfigDir.Text & "Saved d3d11.dll's", FileAttribute.Directory) <> "" Then My.Computer.FileSystem.DeleteDirectory(ConfigDir.Text & "Saved d3d11.dll's", FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    If Dir(ConfigDir.Text & "Slot Names", FileAttribute.Directory) <> "" Then My.Computer.FileSystem.DeleteDirectory(ConfigDir.Text & "Slot Names", FileIO.DeleteDirectoryOption.DeleteAllContents)
                     Dim A As Integer
                     For A = 1 To 25
-                        If Dir(ConfigDir.Text & "Slot" & A, FileAttribute.Directory) <> "" Then my.computer.filesystem.DeleteDirectory(ConfigDir.Text & "Slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        If Dir(ConfigDir.Text & "Slot" & A, FileAttribute.Directory) <> "" Then My.Computer.FileSystem.DeleteDirectory(ConfigDir.Text & "Slot" & A, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     Next
                     If Dir(ConfigDir.Text & "files.txt") <> "" Then Kill(ConfigDir.Text & "files.txt")
                 End If

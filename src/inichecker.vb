@@ -152,7 +152,7 @@ Public Class inichecker
                 ' Only the registry is updated here, and only for a chosen file; myIniFile keeps
                 ' the old path for this instance, which is why the user is asked to reopen the
                 ' editor.
-                If OpenFileDialog1.ShowDialog() = DialogResult.OK Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
+                If OpenFileDialog1.ShowDialog() = DialogResult.OK Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName)
                 MsgBox("For first time setups for non-default .ini locations, please close and reopen the .ini editor to initialise new values.")
             End If
         End If
@@ -173,7 +173,7 @@ Public Class inichecker
                 inistats()
             Else
                 MessageBox.Show("Unable to locate 'SkyrimPrefs.ini'" & vbNewLine & vbNewLine & "Please select the location for 'SkyrimPrefs.ini'")
-                If OpenFileDialog1.ShowDialog() = DialogResult.OK Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
+                If OpenFileDialog1.ShowDialog() = DialogResult.OK Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName)
                 MsgBox("For first time setups for non-default .ini locations, please close and reopen the .ini editor to initialise new values.")
             End If
         End If
@@ -304,7 +304,7 @@ Public Class inichecker
         Me.Close()
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName.ToString())
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ENB Manager", "PrefsPathValue", OpenFileDialog1.FileName)
         End If
 
     End Sub
@@ -327,7 +327,7 @@ Public Class inichecker
             Dim objResult As New System.Text.StringBuilder(256)
             ' The capacity of 256 leaves room for the terminating null, so a longer value is cut
             ' to 255 characters.
-            Dim intCharCount As Integer = GetPrivateProfileString( _
+            GetPrivateProfileString( _
               Section, Key, [Default], objResult, objResult.Capacity, _
               strFilename)
             Return objResult.ToString()
