@@ -4,8 +4,6 @@ Imports System.Security
 Imports Microsoft.Win32
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     Sub loadset()
         Dim gamedir1 As String = GameDir.Text
         ' Detection is switched off during the load. CheckerTimer is switched on at the end on

@@ -2,8 +2,6 @@ Imports System.Drawing
 Imports System.Windows.Forms
 
 Partial Public Class Form1
-    Inherits Form
-
 #Region "Sub Lists"
 
     ''' <summary>

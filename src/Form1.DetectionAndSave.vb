@@ -1,7 +1,5 @@
 Imports System.IO
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     'inserted variables for smaller code
     ''' <summary>
     ''' Reads files.txt under ConfigsPath, one name per line, relative to the game folder. It lists

@@ -1,6 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Declared Public rather than Friend, so code outside this assembly can also reach this
     ''' tooltip.

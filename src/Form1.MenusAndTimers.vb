@@ -5,8 +5,6 @@ Imports System.Security.Cryptography
 Imports System.IO.MemoryMappedFiles
 Imports Microsoft.Win32
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     Private Sub CheckerTimer_Tick(sender As Object, e As EventArgs) Handles CheckerTimer.Tick
         ' The timer is disabled before the check, so each Enable gives exactly one ConfigChecker
         ' run.

@@ -7,8 +7,6 @@ Imports System.IO
 Imports System.Security.AccessControl
 Imports System.Threading
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
 
     ''' <summary>
     ''' Shows what kind of setup the selected slot holds. d3d9.dll is checked before d3d11.dll, so a

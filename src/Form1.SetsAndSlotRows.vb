@@ -2,8 +2,6 @@ Imports System.IO
 Imports System.Security.AccessControl
 
 Partial Public Class Form1
-    Inherits Form
-
     ''' <summary>
     ''' This makes group 1 active: slots 1 to 5 are shown in rows 1 to 5. Each row reads
     ''' slotKname.txt, where K is the slot number.

@@ -1,8 +1,6 @@
 Imports System.Text
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         Instructions.Show()
     End Sub

@@ -4,8 +4,6 @@ Imports ENB_FXAA_SweetFX_Manager.inichecker
 Imports Microsoft.Win32
 
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Each game block below fills GameDir, then ConfigsPath, then creates the config folders. The
     ''' slot names are read afterwards from ConfigsPath. If gamemode matches none of the three

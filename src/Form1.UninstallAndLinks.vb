@@ -1,6 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Uninstall removes the registry key first, then offers to remove folders only if the config
     ''' directory exists. Button4_Click runs the same steps, so keep the two in step.
